@@ -58,7 +58,10 @@ Class Form1
         g_ResistorList.Clear()
         g_ValueList.Clear()
         ' Persists the values bound to settings: desired values, kit choices, tolerances, mode
-        ' check boxes and the radio selection.
+        ' check boxes and the radio selection. A kit picked from a list box does not flow through
+        ' its binding under Mono, so the kit choices are copied here.
+        My.Settings.TXT_COMBO_LIB = comboLibrary.Text
+        My.Settings.TXT_COMBO_LIB_CAP = comboLibrary_Cap.Text
         My.Settings.Save()
     End Sub
 
@@ -106,6 +109,10 @@ Class Form1
 
         'Load Setting
         My.Settings.Reload()
+        ' The kit boxes had no items when their bound Text was first set, so the saved kits are
+        ' selected here.
+        comboLibrary.Text = My.Settings.TXT_COMBO_LIB
+        comboLibrary_Cap.Text = My.Settings.TXT_COMBO_LIB_CAP
 
         ' Clicking the checked radio button runs its handler, which sets up the controls for that
         ' mode and loads its kit. The handlers are wired to Click, not CheckedChanged, so setting
