@@ -8,7 +8,19 @@ Public MustInherit Class FormTests
     Implements IDisposable
 
     Private ReadOnly written As New List(Of String)
+    Private ReadOnly closer As New Timer With {.Interval = 100}
+    Private boxesClosed As Integer
     Friend Form As Form1
+
+    ''' <summary>Message boxes are modal: while a form is open, a timer closes each one and counts it.</summary>
+    Public Sub New()
+        AddHandler closer.Tick, Sub()
+                                    For Each box In Application.OpenForms.Cast(Of Form).Where(Function(o) o IsNot Form AndAlso o.Visible).ToList()
+                                        box.Close()
+                                        boxesClosed += 1
+                                    Next
+                                End Sub
+    End Sub
 
     Friend Sub Kit(ByVal folder As String, ByVal fileName As String, ByVal text As String)
         Dim path = IO.Path.Combine(Application.StartupPath, folder, fileName)
@@ -19,10 +31,14 @@ Public MustInherit Class FormTests
     ''' <summary>Opens a new Form1; fresh starts from the default settings.</summary>
     Friend Function Open(Optional ByVal fresh As Boolean = True) As Form1
         If fresh Then
-            ResCapCalculator.My.MySettings.Default.Reset()
-            ResCapCalculator.My.MySettings.Default.Save()
+            Dim settings = ResCapCalculator.My.MySettings.Default
+            ' Mono's Reset only resets the values that were read already.
+            Dim unused = settings.CHK_SINGLE
+            settings.Reset()
+            settings.Save()
         End If
         Form = New Form1
+        closer.Start()
         Form.Show()
         Application.DoEvents()
         Return Form
@@ -42,23 +58,11 @@ Public MustInherit Class FormTests
         Return parent.Controls.Cast(Of Control).SelectMany(AddressOf AllControls).Concat({parent})
     End Function
 
-    ''' <summary>Runs act while a timer closes each message box that it opens, and counts them.</summary>
+    ''' <summary>Runs act and counts the message boxes that it opened.</summary>
     Friend Function Boxes(ByVal act As Action) As Integer
-        Dim closed = 0
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   For Each box In Application.OpenForms.Cast(Of Form).Where(Function(o) o IsNot Form AndAlso o.Visible).ToList()
-                                       box.Close()
-                                       closed += 1
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            act()
-        Finally
-            timer.Dispose()
-        End Try
-        Return closed
+        Dim before = boxesClosed
+        act()
+        Return boxesClosed - before
     End Function
 
     ''' <summary>Sets up a calculation in the active mode; Go is clicked by the caller.</summary>
@@ -91,6 +95,7 @@ Public MustInherit Class FormTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        closer.Dispose()
         If Form IsNot Nothing Then Shut()
         written.ForEach(AddressOf IO.File.Delete)
     End Sub
