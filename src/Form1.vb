@@ -58,8 +58,8 @@ Class Form1
         g_ResistorList.Clear()
         g_ValueList.Clear()
         ' Persists the values bound to settings: desired values, kit choices, tolerances, mode
-        ' check boxes and the radio selection. A kit picked from a list box does not flow through
-        ' its binding under Mono, so the kit choices are copied here.
+        ' check boxes and the radio selection. Under Mono a kit picked in its drop-down list does
+        ' not reach its setting through the binding, so the kit choices are copied here.
         My.Settings.TXT_COMBO_LIB = comboLibrary.Text
         My.Settings.TXT_COMBO_LIB_CAP = comboLibrary_Cap.Text
         My.Settings.Save()
