@@ -29,7 +29,7 @@ Public MustInherit Class FormTests
     End Sub
 
     ''' <summary>Opens a new Form1; fresh starts from the default settings.</summary>
-    Friend Function Open(Optional ByVal fresh As Boolean = True) As Form1
+    Friend Sub Open(Optional ByVal fresh As Boolean = True)
         If fresh Then
             Dim settings = ResCapCalculator.My.MySettings.Default
             ' Mono's Reset only resets the values that were read already.
@@ -41,8 +41,19 @@ Public MustInherit Class FormTests
         closer.Start()
         Form.Show()
         Application.DoEvents()
-        Return Form
-    End Function
+    End Sub
+
+    ''' <summary>Opens a fresh form in the given mode with the kit TestKit of these entries selected.</summary>
+    Friend Sub OpenOn(ByVal entries As String, ByVal capacitance As Boolean)
+        Kit(If(capacitance, "Cap_Lib", "Res_Lib"), "TestKit.TXT", entries)
+        Open()
+        If capacitance Then
+            Form.comboLibrary_Cap.Text = "TestKit"
+            Form.rbCapacitance.PerformClick()
+        Else
+            Form.comboLibrary.Text = "TestKit"
+        End If
+    End Sub
 
     ''' <summary>Closes the form as the user does, which saves the settings.</summary>
     Friend Sub Shut()

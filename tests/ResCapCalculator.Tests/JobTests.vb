@@ -32,9 +32,7 @@ Public Class JobTests
 
     <Fact>
     Sub EnterListsResistorResultsWithinToleranceSortedByError()
-        Kit("Res_Lib", "TestRes.TXT", "1K, 2K2, 3K3, 4K7, 10K")
-        Open()
-        Form.comboLibrary.Text = "TestRes"
+        OpenOn("1K, 2K2, 3K3, 4K7, 10K", False)
         Ask("3197", "5%", False)
         Enter(Form.tbDesiredValue)
         Assert.Equal({"0.01% | 0.28 | 3197.28 | 4K7 || 10K", "0.09% | 3.00 | 3200.00 | 1K + 2K2", "3.22% | 103.00 | 3300.00 | 3K3"}, Rows())
@@ -43,9 +41,7 @@ Public Class JobTests
 
     <Fact>
     Sub SelectedResistorResultShowsItsCircuit()
-        Kit("Res_Lib", "TestRes.TXT", "1K, 2K2, 4K7")
-        Open()
-        Form.comboLibrary.Text = "TestRes"
+        OpenOn("1K, 2K2, 4K7", False)
         Ask("5K", "1000%", True)
         Form.btGo.PerformClick()
 
@@ -88,10 +84,7 @@ Public Class JobTests
 
     <Fact>
     Sub CapacitanceResultsAreShownInTheirUnits()
-        Kit("Cap_Lib", "TestCap.TXT", "10N, 22N, 4U7")
-        Open()
-        Form.comboLibrary_Cap.Text = "TestCap"
-        Form.rbCapacitance.PerformClick()
+        OpenOn("10N, 22N, 4U7", True)
         Ask("33N", "5%", False)
         Form.btGo.PerformClick()
         Assert.Equal({"-3.03% | -1.00nF | 32.00nF | 10N || 22N"}, Rows())

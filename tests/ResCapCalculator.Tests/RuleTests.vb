@@ -4,17 +4,6 @@
 Public Class RuleTests
     Inherits FormTests
 
-    Private Sub OpenOn(ByVal entries As String, ByVal capacitance As Boolean)
-        Kit(If(capacitance, "Cap_Lib", "Res_Lib"), "TestKit.TXT", entries)
-        Open()
-        If capacitance Then
-            Form.comboLibrary_Cap.Text = "TestKit"
-            Form.rbCapacitance.PerformClick()
-        Else
-            Form.comboLibrary.Text = "TestKit"
-        End If
-    End Sub
-
     Private Sub SingleOnly()
         Form.chkMode_Serial.Checked = False
         Form.chkMode_Parallel.Checked = False
