@@ -59,9 +59,13 @@ Class Form1
         g_ValueList.Clear()
         ' Persists the values bound to settings: desired values, kit choices, tolerances, mode
         ' check boxes and the radio selection. Under Mono a kit picked in its drop-down list does
-        ' not reach its setting through the binding, so the kit choices are copied here.
+        ' not reach its setting through the binding, so the kit choices are copied here; and Mono's
+        ' Save writes a setting not assigned in this run without its value, so each is assigned.
         My.Settings.TXT_COMBO_LIB = comboLibrary.Text
         My.Settings.TXT_COMBO_LIB_CAP = comboLibrary_Cap.Text
+        For Each setting As System.Configuration.SettingsProperty In My.Settings.Properties
+            My.Settings(setting.Name) = My.Settings(setting.Name)
+        Next
         My.Settings.Save()
     End Sub
 

@@ -28,14 +28,18 @@ Public MustInherit Class FormTests
         written.Add(path)
     End Sub
 
-    ''' <summary>Opens a new Form1; fresh starts from the default settings.</summary>
+    ''' <summary>Opens a new Form1; fresh starts from the default settings with no settings file, as a new user.</summary>
     Friend Sub Open(Optional ByVal fresh As Boolean = True)
         If fresh Then
             Dim settings = ResCapCalculator.My.MySettings.Default
             ' Mono's Reset only resets the values that were read already.
             Dim unused = settings.CHK_SINGLE
             settings.Reset()
-            settings.Save()
+            ' Mono keeps the settings file in a folder named after the test assembly, under a company folder.
+            Dim data = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+            For Each folder In IO.Directory.GetDirectories(data).SelectMany(Function(d) IO.Directory.GetDirectories(d, "ResCapCalculator.Tests*"))
+                IO.File.Delete(IO.Path.Combine(folder, "user.config"))
+            Next
         End If
         Form = New Form1
         closer.Start()

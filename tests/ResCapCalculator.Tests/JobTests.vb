@@ -94,6 +94,17 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Sub NextRunAfterAnUntouchedRunShowsTheDefaults()
+        Open()
+        Shut()
+        Open(fresh:=False)
+        Assert.Equal({"E12", "5%", "5%"}, {Form.comboLibrary.Text, Form.comboMaxErrorRate.Text, Form.comboMaxErrorRate_Cap.Text})
+        Ask("4K7", Form.comboMaxErrorRate.Text, False)
+        Form.btGo.PerformClick()
+        Assert.Equal("0.00% | 0.00 | 4700.00 | 4K7", Rows()(0))
+    End Sub
+
+    <Fact>
     Sub NextRunShowsWhatThisRunSet()
         Kit("Res_Lib", "TestRes.TXT", "1K, 2K2")
         Kit("Cap_Lib", "TestCap.TXT", "10N, 22N")
