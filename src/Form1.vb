@@ -118,13 +118,14 @@ Class Form1
         comboLibrary.Text = My.Settings.TXT_COMBO_LIB
         comboLibrary_Cap.Text = My.Settings.TXT_COMBO_LIB_CAP
 
-        ' Clicking the checked radio button runs its handler, which sets up the controls for that
-        ' mode and loads its kit. The handlers are wired to Click, not CheckedChanged, so setting
-        ' Checked alone would not do this.
+        ' The checked radio button's Click handler sets up the controls for that mode and loads its
+        ' kit. The handlers are wired to Click, not CheckedChanged, so setting Checked alone would
+        ' not do this; and they are called directly, as PerformClick does nothing while the form is
+        ' not yet shown.
         If rbCapacitance.Checked Then
-            rbCapacitance.PerformClick()
+            rbCapacitance_CheckedChanged(rbCapacitance, EventArgs.Empty)
         Else
-            rbResistance.PerformClick()
+            rbResistance_CheckedChanged(rbResistance, EventArgs.Empty)
         End If
     End Sub
 
@@ -575,10 +576,6 @@ Class Form1
     End Function
 
     Private Sub btGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGo.Click
-        ' Every enabled mode appends to this one list, and it is sorted once after all of them
-        ' have run.
-        g_ValueList.Clear()
-
         If Not rbCapacitance.Checked Then
 
             Try
@@ -595,6 +592,9 @@ Class Form1
                 Return
             End If
             lstResult.Items.Clear()
+            ' Every enabled mode appends to this one list, and it is sorted once after all of them
+            ' have run. It is cleared with the rows, so a refused Go leaves both as they were.
+            g_ValueList.Clear()
             lblState.Text = ""
 
             If chkMode_Single.Checked Then
@@ -626,6 +626,7 @@ Class Form1
                 Return
             End If
             lstResult.Items.Clear()
+            g_ValueList.Clear()
             lblState.Text = ""
 
             If chkMode_Single.Checked Then
@@ -784,8 +785,8 @@ Class Form1
         ' Reloads the kit so g_ResistorList holds resistor values again after capacitor mode.
         comboLibrary_SelectedIndexChanged(Nothing, Nothing)
 
-        ' Set explicitly so the checked state matches the mode just set up, including when reached
-        ' through PerformClick.
+        ' Set explicitly so the checked state matches the mode just set up, including when called
+        ' from Form1_Load.
         rbResistance.Checked = True
     End Sub
 

@@ -60,6 +60,12 @@ Public Class JobTests
         Assert.False(Form.Panel_Res_3.Visible)
         Assert.Equal({"1K", "2K2", "4K7"}, {Form.lbl_R1_SandP.Text, Form.lbl_R2_SandP.Text, Form.lbl_R3_SandP.Text})
         Assert.Equal({"5387.50", "387.50", "7.75%"}, {Form.lblDetail_Value.Text, Form.lblDetail_ErrorValue.Text, Form.lblDetail_ErrorRate.Text})
+
+        ' A Go refused for a mistyped value leaves the rows, and each still shows its circuit.
+        Ask("5X", "1000%", True)
+        Assert.Equal(1, Boxes(AddressOf Form.btGo.PerformClick))
+        Pick("1K + 4K7")
+        Assert.Equal({"1K", "4K7"}, {Form.lbl_R1_Serial.Text, Form.lbl_R2_Serial.Text})
     End Sub
 
     <Fact>
