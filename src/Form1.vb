@@ -123,9 +123,9 @@ Class Form1
         ' not do this; and they are called directly, as PerformClick does nothing while the form is
         ' not yet shown.
         If rbCapacitance.Checked Then
-            rbCapacitance_CheckedChanged(rbCapacitance, EventArgs.Empty)
+            rbCapacitance_Click(rbCapacitance, EventArgs.Empty)
         Else
-            rbResistance_CheckedChanged(rbResistance, EventArgs.Empty)
+            rbResistance_Click(rbResistance, EventArgs.Empty)
         End If
     End Sub
 
@@ -752,7 +752,7 @@ Class Form1
     ''' Switches the form to resistor mode, clears old results and reloads the resistor kit. It is
     ''' also run from Form1_Load. The kit loader ignores its arguments, so Nothing is passed.
     ''' </summary>
-    Private Sub rbResistance_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbResistance.Click
+    Private Sub rbResistance_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbResistance.Click
         GroupBox1.Text = "Resistance Kit"
         GroupBox2.Text = "Resistance Calculate"
         Label1.Text = "Desired Resistance"
@@ -794,7 +794,7 @@ Class Form1
     ''' Mirror of the resistor handler for capacitor mode, reloading the capacitor kit into the
     ''' shared list.
     ''' </summary>
-    Private Sub rbCapacitance_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbCapacitance.Click
+    Private Sub rbCapacitance_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbCapacitance.Click
         GroupBox1.Text = "Capacitance Kit"
         GroupBox2.Text = "Capacitance Calculate"
         Label1.Text = "Desired Capacitance"
