@@ -67,7 +67,7 @@ Partial Class Form1
         Me.lblDetail_ErrorValue = New System.Windows.Forms.Label
         Me.lblDetail_Value = New System.Windows.Forms.Label
         Me.Panel_Bk = New System.Windows.Forms.Panel
-        Me.lbl1221 = New System.Windows.Forms.Label
+        Me.lblValueCaption = New System.Windows.Forms.Label
         Me.lstResult = New System.Windows.Forms.ListView
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
@@ -176,7 +176,7 @@ Partial Class Form1
         Me.GroupBox2.Controls.Add(Me.lblDetail_ErrorValue)
         Me.GroupBox2.Controls.Add(Me.lblDetail_Value)
         Me.GroupBox2.Controls.Add(Me.Panel_Bk)
-        Me.GroupBox2.Controls.Add(Me.lbl1221)
+        Me.GroupBox2.Controls.Add(Me.lblValueCaption)
         Me.GroupBox2.Controls.Add(Me.lstResult)
         Me.GroupBox2.Controls.Add(Me.btGo)
         Me.GroupBox2.Controls.Add(Me.Label1)
@@ -610,17 +610,17 @@ Partial Class Form1
         Me.Panel_Bk.Size = New System.Drawing.Size(207, 129)
         Me.Panel_Bk.TabIndex = 46
         '
-        'lbl1221
+        'lblValueCaption
         '
-        Me.lbl1221.BackColor = System.Drawing.Color.GhostWhite
-        Me.lbl1221.Font = New System.Drawing.Font("Times New Roman", 10.0!)
-        Me.lbl1221.ForeColor = System.Drawing.Color.DimGray
-        Me.lbl1221.Location = New System.Drawing.Point(421, 269)
-        Me.lbl1221.Name = "lbl1221"
-        Me.lbl1221.Size = New System.Drawing.Size(48, 24)
-        Me.lbl1221.TabIndex = 6
-        Me.lbl1221.Text = "Value:"
-        Me.lbl1221.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblValueCaption.BackColor = System.Drawing.Color.GhostWhite
+        Me.lblValueCaption.Font = New System.Drawing.Font("Times New Roman", 10.0!)
+        Me.lblValueCaption.ForeColor = System.Drawing.Color.DimGray
+        Me.lblValueCaption.Location = New System.Drawing.Point(421, 269)
+        Me.lblValueCaption.Name = "lblValueCaption"
+        Me.lblValueCaption.Size = New System.Drawing.Size(48, 24)
+        Me.lblValueCaption.TabIndex = 6
+        Me.lblValueCaption.Text = "Value:"
+        Me.lblValueCaption.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lstResult
         '
@@ -790,7 +790,7 @@ Partial Class Form1
     Friend WithEvents btGo As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents tbDesiredValue As System.Windows.Forms.TextBox
-    Friend WithEvents lbl1221 As System.Windows.Forms.Label
+    Friend WithEvents lblValueCaption As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
