@@ -142,10 +142,9 @@ Class Form1
         If resTxt.Length > 0 Then
             Dim value As String = ""
             Dim unit As String = ""
-            Dim unitWord As String
             Dim index As Integer
             Dim chTemp As String
-            Dim resPercent As Double
+            Dim multiplier As Double
             unit = ""
             value = ""
             ' GetChar is 1-based, so the loop runs from 1 to Length.
@@ -167,18 +166,17 @@ Class Form1
                 End If
             Next
 
-            resPercent = 1
-            unitWord = unit
-            Select Case unitWord
+            multiplier = 1
+            Select Case unit
                 Case "M"
-                    resPercent = 1000000.0#
+                    multiplier = 1000000.0#
                 Case "K"
-                    resPercent = 1000
+                    multiplier = 1000
                 Case "R"
             End Select
             Try
                 rValue = CType(value, Double)
-                rValue = rValue * resPercent
+                rValue = rValue * multiplier
                 bResOK = True
             Catch ex As Exception
             End Try
@@ -841,17 +839,17 @@ Class Form1
             Dim ivalue As String = ""
             Dim index As Integer
             Dim chTemp As Char
-            Dim resPercent As Double
+            Dim multiplier As Double
 
             ivalue = ""
 
-            resPercent = 1
+            multiplier = 1
             For index = 1 To capTxt.Length
                 chTemp = GetChar(capTxt, index)
                 Select Case chTemp
-                    Case "U"c : ivalue &= "." : resPercent = 0.000001
-                    Case "N"c : ivalue &= "." : resPercent = 0.000000001
-                    Case "P"c : ivalue &= "." : resPercent = 0.000000000001
+                    Case "U"c : ivalue &= "." : multiplier = 0.000001
+                    Case "N"c : ivalue &= "." : multiplier = 0.000000001
+                    Case "P"c : ivalue &= "." : multiplier = 0.000000000001
                     Case "F"c
                     Case Else
                         ivalue &= chTemp
@@ -867,7 +865,7 @@ Class Form1
 
             Try
                 capValue = CType(ivalue, Double)
-                capValue = capValue * resPercent
+                capValue = capValue * multiplier
                 bResOK = True
             Catch ex As Exception
 
