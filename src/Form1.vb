@@ -972,7 +972,7 @@ Class Form1
         Dim ii As Integer
         Dim errRate As Double
         Dim errValue As Double
-        Dim Resistance As Double
+        Dim Capacitance As Double
         Dim resTemp1 As RES_UNIT
         Dim resTemp2 As RES_UNIT
         Dim valTemp As VAL_UNIT
@@ -994,8 +994,8 @@ Class Form1
 
                         ' Capacitors in series combine like resistors in parallel, so 10n and 10n
                         ' give 5n. The result is tagged TYPE_SERIAL and drawn on the series panel.
-                        Resistance = (resTemp1.rValue * resTemp2.rValue) / (resTemp1.rValue + resTemp2.rValue)
-                        errValue = Resistance - g_DesiredValue
+                        Capacitance = (resTemp1.rValue * resTemp2.rValue) / (resTemp1.rValue + resTemp2.rValue)
+                        errValue = Capacitance - g_DesiredValue
                         errRate = (errValue / g_DesiredValue) * 100
 
                         If Math.Abs(errRate) <= cstMaxErrorRate Then
@@ -1004,7 +1004,7 @@ Class Form1
                             valTemp.ErrorRate = errRate
                             valTemp.ErrorValue = errValue
                             valTemp.type = CAL_TYPE.TYPE_SERIAL
-                            valTemp.Value = Resistance
+                            valTemp.Value = Capacitance
                             valTemp.Res(0) = resTemp1.express
                             valTemp.Res(1) = resTemp2.express
                             valTemp.Res(2) = 0
@@ -1029,7 +1029,7 @@ Class Form1
         Dim ii As Integer
         Dim errRate As Double
         Dim errValue As Double
-        Dim Resistance As Double
+        Dim Capacitance As Double
         Dim resTemp1 As RES_UNIT
         Dim resTemp2 As RES_UNIT
         Dim valTemp As VAL_UNIT
@@ -1049,8 +1049,8 @@ Class Form1
                     resTemp2 = g_ResistorList(ii)
                     If resTemp2.rValue <> 0 Then
                         ' Capacitors in parallel add, so 10n and 22n give 32n.
-                        Resistance = resTemp1.rValue + resTemp2.rValue
-                        errValue = Resistance - g_DesiredValue
+                        Capacitance = resTemp1.rValue + resTemp2.rValue
+                        errValue = Capacitance - g_DesiredValue
                         errRate = (errValue / g_DesiredValue) * 100
                         If Math.Abs(errRate) <= cstMaxErrorRate Then
                             valTemp = New VAL_UNIT
@@ -1058,7 +1058,7 @@ Class Form1
                             valTemp.ErrorRate = errRate
                             valTemp.ErrorValue = errValue
                             valTemp.type = CAL_TYPE.TYPE_PARALLEL
-                            valTemp.Value = Resistance
+                            valTemp.Value = Capacitance
                             valTemp.Res(0) = resTemp1.express
                             valTemp.Res(1) = resTemp2.express
                             valTemp.Res(2) = 0
@@ -1084,7 +1084,7 @@ Class Form1
         Dim iii As Integer
         Dim errRate As Double
         Dim errValue As Double
-        Dim Resistance As Double
+        Dim Capacitance As Double
         Dim resTemp1 As RES_UNIT
         Dim resTemp2 As RES_UNIT
         Dim resTemp3 As RES_UNIT
@@ -1111,10 +1111,10 @@ Class Form1
                                 ' C1 and C2 in parallel add, then that sum is in series with C3.
                                 ' For example, 10n + 10n = 20n, and 20n in series with 20n gives
                                 ' 10n.
-                                Resistance = resTemp1.rValue + resTemp2.rValue
-                                Resistance = (Resistance * resTemp3.rValue) / (Resistance + resTemp3.rValue)
+                                Capacitance = resTemp1.rValue + resTemp2.rValue
+                                Capacitance = (Capacitance * resTemp3.rValue) / (Capacitance + resTemp3.rValue)
 
-                                errValue = Resistance - g_DesiredValue
+                                errValue = Capacitance - g_DesiredValue
                                 errRate = (errValue / g_DesiredValue) * 100
                                 If Math.Abs(errRate) <= cstMaxErrorRate Then
                                     valTemp = New VAL_UNIT
@@ -1122,7 +1122,7 @@ Class Form1
                                     valTemp.ErrorRate = errRate
                                     valTemp.ErrorValue = errValue
                                     valTemp.type = CAL_TYPE.TYPE_SERIALANDPARALLEL
-                                    valTemp.Value = Resistance
+                                    valTemp.Value = Capacitance
                                     valTemp.Res(0) = resTemp1.express
                                     valTemp.Res(1) = resTemp2.express
                                     valTemp.Res(2) = resTemp3.express
