@@ -49,7 +49,7 @@ Class Form1
     ''' Tolerance in percent: 5 keeps results within ±5% of the desired value. It is overwritten
     ''' from the combo box on every Go.
     ''' </summary>
-    Private cstMaxErrorRate As Double = 5
+    Private g_MaxErrorRate As Double = 5
     Private g_DesiredValue As Double
 
     Private cstRESLableBkColor As Color = Color.FromArgb(&HFF, &HFC, &HF8)
@@ -264,7 +264,7 @@ Class Form1
                 errRate = (errValue / g_DesiredValue) * 100
             End If
 
-            If Math.Abs(errRate) <= cstMaxErrorRate Then
+            If Math.Abs(errRate) <= g_MaxErrorRate Then
                 valTemp = New VAL_UNIT
                 valTemp.ErrorRateAbs = Math.Abs(errRate)
                 valTemp.ErrorRate = errRate
@@ -318,7 +318,7 @@ Class Form1
                         ' Example: 4K7 + 330 = 5030 against 5K gives an errValue of 30 and an
                         ' errRate of +0.6%.
                         errRate = (errValue / g_DesiredValue) * 100
-                        If Math.Abs(errRate) <= cstMaxErrorRate Then
+                        If Math.Abs(errRate) <= g_MaxErrorRate Then
                             valTemp = New VAL_UNIT
                             valTemp.ErrorRateAbs = Math.Abs(errRate)
                             valTemp.ErrorRate = errRate
@@ -374,7 +374,7 @@ Class Form1
                         Resistance = resTemp1.rValue * resTemp2.rValue / (resTemp1.rValue + resTemp2.rValue)
                         errValue = Resistance - g_DesiredValue
                         errRate = (errValue / g_DesiredValue) * 100
-                        If Math.Abs(errRate) <= cstMaxErrorRate Then
+                        If Math.Abs(errRate) <= g_MaxErrorRate Then
                             valTemp = New VAL_UNIT
                             valTemp.ErrorRateAbs = Math.Abs(errRate)
                             valTemp.ErrorRate = errRate
@@ -439,7 +439,7 @@ Class Form1
 
                                 errValue = Resistance - g_DesiredValue
                                 errRate = (errValue / g_DesiredValue) * 100
-                                If Math.Abs(errRate) <= cstMaxErrorRate Then
+                                If Math.Abs(errRate) <= g_MaxErrorRate Then
                                     valTemp = New VAL_UNIT
                                     valTemp.ErrorRateAbs = Math.Abs(errRate)
                                     valTemp.ErrorRate = errRate
@@ -579,7 +579,7 @@ Class Form1
             Try
                 ' The implicit String-to-Double conversion is what throws on bad text, and this
                 ' Try exists to catch it.
-                cstMaxErrorRate = GetMaxErrorRateFromString(comboMaxErrorRate.Text)
+                g_MaxErrorRate = GetMaxErrorRateFromString(comboMaxErrorRate.Text)
             Catch ex As Exception
                 MsgBox("Max Error Rate Invalid!")
                 Return
@@ -613,7 +613,7 @@ Class Form1
         Else    'Capacitance
 
             Try
-                cstMaxErrorRate = GetMaxErrorRateFromString(comboMaxErrorRate_Cap.Text)
+                g_MaxErrorRate = GetMaxErrorRateFromString(comboMaxErrorRate_Cap.Text)
             Catch ex As Exception
                 MsgBox("Max Error Rate Invalid!")
                 Return
@@ -946,7 +946,7 @@ Class Form1
                 errRate = (errValue / g_DesiredValue) * 100
             End If
 
-            If Math.Abs(errRate) <= cstMaxErrorRate Then
+            If Math.Abs(errRate) <= g_MaxErrorRate Then
                 valTemp = New VAL_UNIT
                 valTemp.ErrorRateAbs = Math.Abs(errRate)
                 valTemp.ErrorRate = errRate
@@ -998,7 +998,7 @@ Class Form1
                         errValue = Capacitance - g_DesiredValue
                         errRate = (errValue / g_DesiredValue) * 100
 
-                        If Math.Abs(errRate) <= cstMaxErrorRate Then
+                        If Math.Abs(errRate) <= g_MaxErrorRate Then
                             valTemp = New VAL_UNIT
                             valTemp.ErrorRateAbs = Math.Abs(errRate)
                             valTemp.ErrorRate = errRate
@@ -1052,7 +1052,7 @@ Class Form1
                         Capacitance = resTemp1.rValue + resTemp2.rValue
                         errValue = Capacitance - g_DesiredValue
                         errRate = (errValue / g_DesiredValue) * 100
-                        If Math.Abs(errRate) <= cstMaxErrorRate Then
+                        If Math.Abs(errRate) <= g_MaxErrorRate Then
                             valTemp = New VAL_UNIT
                             valTemp.ErrorRateAbs = Math.Abs(errRate)
                             valTemp.ErrorRate = errRate
@@ -1116,7 +1116,7 @@ Class Form1
 
                                 errValue = Capacitance - g_DesiredValue
                                 errRate = (errValue / g_DesiredValue) * 100
-                                If Math.Abs(errRate) <= cstMaxErrorRate Then
+                                If Math.Abs(errRate) <= g_MaxErrorRate Then
                                     valTemp = New VAL_UNIT
                                     valTemp.ErrorRateAbs = Math.Abs(errRate)
                                     valTemp.ErrorRate = errRate
